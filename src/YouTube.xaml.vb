@@ -2,8 +2,7 @@ Imports System.Windows
 
 Class YouTube
 	Private Sub MediaElement_MediaFailed(ByVal sender As System.Object, ByVal e As System.Windows.ExceptionRoutedEventArgs)
-		Dim _s As String = e.ErrorException.Message.ToString
-		MessageBox.Show(_s, "MediaElement", MessageBoxButton.OK, MessageBoxImage.Error)
+		MessageBox.Show(e.ErrorException.Message, "MediaElement", MessageBoxButton.OK, MessageBoxImage.Error)
 	End Sub
 
 	Private Sub play_button_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs)
